@@ -151,7 +151,7 @@ Public Class Form1
             New EncoderParameter(myEncoder, CType(Convert.ToInt32(NumericUpDown1.Value), Int64))
         Try
             ' If Process has not run, resultimg is Nothing and this save fails into the catch.
-            resultimg.Save(My.Settings.lim_path & "\image\" & TextBox1.Text & ".jpg", myImageCodecInfo, myEncoderParameters)
+            resultimg.Save(Path.Combine(My.Settings.lim_path, "image", TextBox1.Text & ".jpg"), myImageCodecInfo, myEncoderParameters)
         Catch ex As Exception
             Label2.Text = "Unable to save image"
             Exit Sub
