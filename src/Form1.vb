@@ -71,10 +71,10 @@ Public Class Form1
         gr.DrawEllipse(penblue, (w - rad) \ 2, (w - rad) \ 2, rad, rad)
         Dim rapporto As Decimal = 0.93
 
-        tx = Convert.ToInt32(MaskedTextBox1.Text)
-        ty = Convert.ToInt32(MaskedTextBox2.Text)
-        twidth = Convert.ToInt32(MaskedTextBox3.Text)
-        theight = Convert.ToInt32(MaskedTextBox4.Text)
+        tx = Val(MaskedTextBox1.Text)
+        ty = Val(MaskedTextBox2.Text)
+        twidth = Val(MaskedTextBox3.Text)
+        theight = Val(MaskedTextBox4.Text)
         ' The box values are written unscaled to lim.ini, but the preview draws them at 0.93.
         ' Example: tx 200 is drawn at x 186.
         gr.FillRectangle(System.Drawing.Brushes.White, tx * rapporto, ty * rapporto, twidth * rapporto, theight * rapporto)

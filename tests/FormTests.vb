@@ -96,6 +96,12 @@ Public Class FormTests
             Assert.Equal(Color.White.ToArgb(), DirectCast(form.PictureBox1.Image, Bitmap).GetPixel(773, 200).ToArgb())
             form.CheckBox2.Checked = False
             form.CheckBox4.Checked = False
+
+            ' An emptied title box counts as 0.
+            form.MaskedTextBox3.Text = ""
+            form.Button1.PerformClick()
+            Assert.Equal("Done!", form.Label2.Text)
+            form.MaskedTextBox3.Text = "700"
         End Using
     End Sub
 
