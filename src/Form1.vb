@@ -40,7 +40,8 @@ Public Class Form1
         ' NumericUpDown2 is limited to 0-255, so the byte conversion cannot overflow.
         Dim thresh_filter As AForge.Imaging.Filters.Threshold = New AForge.Imaging.Filters.Threshold(Convert.ToByte(NumericUpDown2.Value))
 
-        resultimg = resize_filter.Apply(immagine)
+        ' The filters take no indexed colours, such as a GIF's, so the picture goes in as 24-bit RGB.
+        resultimg = resize_filter.Apply(AForge.Imaging.Image.Clone(immagine, PixelFormat.Format24bppRgb))
 
         If CheckBox2.Checked Then resultimg = invert_filter.Apply(resultimg)
         resultimg = grayScale_filter.Apply(resultimg)

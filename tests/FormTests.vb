@@ -102,6 +102,11 @@ Public Class FormTests
             form.Button1.PerformClick()
             Assert.Equal("Done!", form.Label2.Text)
             form.MaskedTextBox3.Text = "700"
+
+            ' A GIF's colours are indexed: orange comes out gray, about 170.
+            OpenPicture(form, SavePicture(Color.Orange, ImageFormat.Gif, ".gif"))
+            form.Button1.PerformClick()
+            Assert.InRange(DirectCast(form.PictureBox1.Image, Bitmap).GetPixel(773, 200).R, 160, 176)
         End Using
     End Sub
 

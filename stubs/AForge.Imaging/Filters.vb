@@ -22,7 +22,9 @@ Namespace AForge.Imaging.Filters
             Me.newHeight = newHeight
         End Sub
 
+        ''' <summary>Takes 24-bit RGB images only (the library also takes 8-bit grayscale, which Form1 never hands it).</summary>
         Public Function Apply(ByVal image As Bitmap) As Bitmap Implements IFilter.Apply
+            If image.PixelFormat <> PixelFormat.Format24bppRgb Then Throw New ArgumentException("Unsupported pixel format of the source image.")
             Dim result As New Bitmap(newWidth, newHeight, PixelFormat.Format32bppArgb)
             Using gr As Graphics = Graphics.FromImage(result)
                 gr.InterpolationMode = InterpolationMode.HighQualityBicubic
