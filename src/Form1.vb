@@ -133,11 +133,11 @@ Public Class Form1
     End Function
     
     Private Sub AddTemplateToToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles AddTemplateToToolStripMenuItem.Click
-        If (Not My.Computer.FileSystem.FileExists(My.Settings.lim_path + "\lim.ini")) Then
+        While (Not My.Computer.FileSystem.FileExists(My.Settings.lim_path + "\lim.ini"))
             MsgBox("Select Labelflash Index Maker path before proceding")
             ' Cancelling the folder dialog aborts without writing anything.
             If (Not getlimpath()) Then Exit Sub
-        End If
+        End While
 
         Dim lim_version As Integer
         Dim myEncoder As System.Drawing.Imaging.Encoder
