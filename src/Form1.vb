@@ -163,10 +163,9 @@ Public Class Form1
         file = New System.IO.StreamReader(My.Settings.lim_path & "\lim.ini")
         outfile = New System.IO.StreamWriter(My.Settings.lim_path & "\lim.ini.new")
 
-        ' The loop stops once the stream is at its end, so the last line read is still held in
-        ' line and gets written after the loop.
+        ' The loop runs until ReadLine gives Nothing, so the last line is checked too.
         Dim line As String = file.ReadLine()
-        While (Not file.EndOfStream())
+        While (line IsNot Nothing)
             If line.StartsWith("LayoutNum=") Then
                 ' Takes everything after the first "=" as the layout count.
                 lim_version = Convert.ToInt32(line.Substring(line.IndexOf("=") + 1))
