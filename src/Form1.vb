@@ -82,7 +82,10 @@ Public Class Form1
         gr.DrawRectangle(penblue, tx * rapporto, ty * rapporto, twidth * rapporto, theight * rapporto)
 
         gr.Dispose()
+        penblue.Dispose()
 
+        ' The previous preview is released; the loaded picture is kept for Reload original.
+        If PictureBox1.Image IsNot immagine Then PictureBox1.Image.Dispose()
         PictureBox1.Image = result
         Cursor.Current = Cursors.Default
         Label2.Text = "Done!"
