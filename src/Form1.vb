@@ -115,7 +115,7 @@ Public Class Form1
         Me.Text = My.Application.Info.ProductName & " - " & My.Application.Info.Version.ToString & " " & My.Application.Info.Copyright
     End Sub
 
-    Private Sub InfoToolStripMenuItem1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles InfoToolStripMenuItem1.Click
+    Private Sub InfoToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles InfoToolStripMenuItem.Click
         AboutBox1.Show()
     End Sub
 

@@ -134,7 +134,7 @@ Public Class FormTests
     <Fact>
     Public Sub InfoShowsTheAboutBox()
         Using form As Form1 = ShowForm()
-            form.InfoToolStripMenuItem1.PerformClick()
+            form.InfoToolStripMenuItem.PerformClick()
             Application.DoEvents()
             Dim about As AboutBox1 = Application.OpenForms.OfType(Of AboutBox1)().Single()
             Assert.Equal("Image2LabelFlashConverter", about.LabelProductName.Text)
