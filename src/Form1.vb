@@ -142,7 +142,7 @@ Public Class Form1
             If (Not getlimpath()) Then Exit Sub
         End While
 
-        Dim lim_version As Integer
+        Dim layout_num As Integer
         Dim myEncoder As System.Drawing.Imaging.Encoder
         Dim myImageCodecInfo As ImageCodecInfo
         Dim myEncoderParameters As EncoderParameters
@@ -171,8 +171,8 @@ Public Class Form1
         While (line IsNot Nothing)
             If line.StartsWith("LayoutNum=") Then
                 ' Takes everything after the first "=" as the layout count.
-                lim_version = Convert.ToInt32(line.Substring(line.IndexOf("=") + 1))
-                line = "LayoutNum=" & (lim_version + 1).ToString
+                layout_num = Convert.ToInt32(line.Substring(line.IndexOf("=") + 1))
+                line = "LayoutNum=" & (layout_num + 1).ToString
             End If
             outfile.WriteLine(line)
             line = file.ReadLine()
@@ -184,7 +184,7 @@ Public Class Form1
 
         ' The new section takes the old LayoutNum value as its index. If no LayoutNum line is
         ' found, this stays 0 and gives [Layout0].
-        outfile.WriteLine("[Layout" & lim_version.ToString & "]")
+        outfile.WriteLine("[Layout" & layout_num.ToString & "]")
         outfile.WriteLine("Name=" & """" & TextBox1.Text & "   [6 min]" & """")
         outfile.WriteLine(My.Resources.String3) 'string3
         outfile.WriteLine("BgImage=" & """" & ".\\image\" & TextBox1.Text & ".jpg" & """")
