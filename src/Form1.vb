@@ -152,7 +152,7 @@ Public Class Form1
         myEncoder = System.Drawing.Imaging.Encoder.Quality
         myEncoderParameters = New EncoderParameters(1)
         myEncoderParameters.Param(0) = _
-            New EncoderParameter(myEncoder, CType(Convert.ToInt32(NumericUpDown1.Value), Int64))
+            New EncoderParameter(myEncoder, Convert.ToInt64(NumericUpDown1.Value))
         Try
             ' If Process has not run, resultimg is Nothing and this save fails into the catch.
             resultimg.Save(Path.Combine(My.Settings.lim_path, "image", TextBox1.Text & ".jpg"), myImageCodecInfo, myEncoderParameters)
